@@ -10,9 +10,10 @@ Public Class Form1Tests
             form.Show()
             CType(form.Controls.Find(radio, True)(0), RadioButton).Checked = True
             Dim combo = CType(form.Controls.Find("cmbNumeroCaratteri", True)(0), ComboBox)
+            Dim button = CType(form.Controls.Find("Button1", True)(0), Button)
             For Each index In indexes
                 combo.SelectedIndex = index
-                CType(form.Controls.Find("Button1", True)(0), Button).PerformClick()
+                button.PerformClick()
             Next
             Return form.Controls.Find("TextBox1", True)(0).Text.Split({vbNewLine}, StringSplitOptions.None)
         End Using
