@@ -205,6 +205,7 @@ Public Class Form1
             TextBox1.Text = vbNewLine & TextBox1.Text
             ' Resetting z here lets the next click count again from 0 up to ch.
             z = 0
+            rand.Dispose()
         End If
     End Sub
 

@@ -3,12 +3,12 @@ Public Class Form1Tests
     Private Const Letters = "ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz"
     Private Const Digits = "0123456789"
 
-    ' Shows a new Form1, checks the named option, then for each combo index given chooses it (-1
+    ' Shows a new Form1, checks the named option (Nothing leaves the form's default), then for each combo index given chooses it (-1
     ' for none) and presses Button1; returns TextBox1's lines.
     Private Shared Function Press(radio As String, ParamArray indexes As Integer()) As String()
         Using form As New Form1()
             form.Show()
-            CType(form.Controls.Find(radio, True)(0), RadioButton).Checked = True
+            If radio IsNot Nothing Then CType(form.Controls.Find(radio, True)(0), RadioButton).Checked = True
             Dim combo = CType(form.Controls.Find("cmbNumeroCaratteri", True)(0), ComboBox)
             Dim button = CType(form.Controls.Find("Button1", True)(0), Button)
             For Each index In indexes
@@ -28,6 +28,13 @@ Public Class Form1Tests
         Dim password = Press(radio, 4)(1)
         Assert.Equal(8, password.Length)
         Assert.All(password, Sub(c) Assert.Contains(CStr(c), allowed))
+    End Sub
+
+    <Fact>
+    Public Sub LengthWithNoOptionTouchedGivesMixedLetters()
+        Dim password = Press(Nothing, 11)(1)
+        Assert.All(password, Sub(c) Assert.Contains(CStr(c), Letters))
+        Assert.True(password.Distinct().Count() > 1, password)
     End Sub
 
     <Fact>
