@@ -3,8 +3,8 @@ Public Class Form1Tests
     Private Const Letters = "ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz"
     Private Const Digits = "0123456789"
 
-    ' Shows a new Form1, checks the named option (Nothing leaves the form's default), then for each combo index given chooses it (-1
-    ' for none) and presses Button1; returns TextBox1's lines.
+    ' Shows a new Form1, checks the named option (Nothing keeps the form's default), then for each
+    ' combo index given chooses it (-1 for none) and presses Button1; returns TextBox1's lines.
     Private Shared Function Press(radio As String, ParamArray indexes As Integer()) As String()
         Using form As New Form1()
             form.Show()
